@@ -312,6 +312,7 @@ Partial Class Form1
         Me.bookm.Size = New System.Drawing.Size(139, 85)
         Me.bookm.TabIndex = 5
         Me.bookm.Text = ""
+        Me.bookm.WordWrap = False
         '
         'screens
         '
@@ -320,6 +321,7 @@ Partial Class Form1
         Me.screens.Size = New System.Drawing.Size(144, 85)
         Me.screens.TabIndex = 6
         Me.screens.Text = ""
+        Me.screens.WordWrap = False
         '
         'NotifyIcon1
         '

@@ -29,6 +29,9 @@ Public Class Form1
         If Dir("C:\MelnoLix\cache", FileAttribute.Directory) = "" Then
             MkDir("C:\MelnoLix\cache")
         End If
+        If Dir("C:\MelnoLix\bookmarks", FileAttribute.Directory) = "" Then
+            MkDir("C:\MelnoLix\bookmarks")
+        End If
         ' The error page is rewritten on every start so the timer can always navigate to it.
         ' PlainText keeps the HTML tags as written.
         screens.Text = "<TITLE>Error Message.</TITLE><h2>MelnoLix Cannot load this page.</h2><br><p>Browser offline.</p>"
@@ -106,11 +109,11 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click, GoBackToolStripMenuItem.Click
         browser.GoBack()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, ForwardToolStripMenuItem.Click
         browser.GoForward()
     End Sub
 

@@ -106,6 +106,7 @@ Partial Class book
         Me.savet.Size = New System.Drawing.Size(79, 37)
         Me.savet.TabIndex = 6
         Me.savet.Text = ""
+        Me.savet.WordWrap = False
         '
         'Button3
         '

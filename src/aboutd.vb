@@ -1,0 +1,8 @@
+''' <summary>
+''' About: the program's name and version, read from the assembly.
+''' </summary>
+Public Class aboutd
+    Private Sub aboutd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Label1.Text = My.Application.Info.ProductName & vbNewLine & "Version " & My.Application.Info.Version.ToString
+    End Sub
+End Class

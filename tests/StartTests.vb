@@ -1,0 +1,24 @@
+Public Class StartTests
+    <Fact>
+    Public Sub StartWritesFoldersAndErrorPageAndShowsItOffline()
+        Dim form As Form1 = Started()
+        Assert.True(Directory.Exists("C:\MelnoLix\cache"))
+        Assert.True(Directory.Exists("C:\MelnoLix\bookmarks"))
+        Assert.True(File.Exists("C:\MelnoLix\screens\errormsg.html"))
+        Assert.Equal(New Drawing.Size(800, 600), form.Size)
+        ' The start page www.homepage.example cannot load here, so the error page replaces it.
+        Assert.Equal("Error Message. - MelnoLix Browser", form.Text)
+        Assert.EndsWith("errormsg.html", form.urlt.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ResizeAndMainMenu()
+        Dim form As Form1 = Started()
+        form.Width = 1000
+        Assert.Equal(992, form.browser.Width)
+        Assert.Equal(600, form.urlt.Width)
+        form.ToolStripButton5.PerformClick()
+        Assert.True(form.setmenu.Visible)
+        form.setmenu.Close()
+    End Sub
+End Class
