@@ -30,7 +30,9 @@ Public Class Engine
         host.Controls.Add(view)
         AddHandler view.Resize, Sub() content.MaximumSize = New Size(view.ClientSize.Width - 24, 0)
         AddHandler content.MouseMove, Sub(sender, e) Report(If(content.LinkAt(e.Location)?.LinkData, ""))
-        AddHandler content.MouseDown, Sub(sender, e) page.Pressed = If(content.LinkAt(e.Location) Is Nothing, "BODY", "A")
+        AddHandler view.MouseMove, Sub() Report("")
+        AddHandler content.MouseDown, AddressOf Pressed
+        AddHandler view.MouseDown, AddressOf Pressed
         AddHandler content.LinkClicked, AddressOf Clicked
         Return True
     End Function
@@ -183,8 +185,14 @@ Public Class Engine
         RaiseEvent LoadFinished(Me, New LoadFinishedEventArgs(url))
     End Sub
 
-    ''' <summary>A link loads its address; one for a new window asks the control first.</summary>
+    ''' <summary>Keeps the element the mouse was pressed on: a link, else the body.</summary>
+    Private Sub Pressed(sender As Object, e As MouseEventArgs)
+        If page IsNot Nothing Then page.Pressed = If(sender Is content AndAlso content.LinkAt(e.Location) IsNot Nothing, "A", "BODY")
+    End Sub
+
+    ''' <summary>A left click loads a link's address; one for a new window asks the control first.</summary>
     Private Sub Clicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+        If e.Button <> MouseButtons.Left Then Return
         If e.Link.Name = "_blank" AndAlso newWindow IsNot Nothing AndAlso newWindow(Me, New CreateNewWindowEventArgs(False)) Then Return
         Go(e.Link.LinkData)
     End Sub
