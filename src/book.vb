@@ -19,9 +19,9 @@ Public Class book
         bcount2 = 0
 
         ' The count file decides how many entries are listed, and entries beyond that count are
-        ' ignored. A count that is not a number reads as 0.
+        ' ignored. A count that is not a number reads as 0. Trim drops the line break before each entry.
         While bcount2 <> Val(nofb.Text)
-            ListBox1.Items.Add(waf(bcount2))
+            ListBox1.Items.Add(waf(bcount2).Trim())
             bcount2 += 1
         End While
 

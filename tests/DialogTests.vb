@@ -71,7 +71,7 @@ Public Class DialogTests
     Private Function Listed(form As Form1, change As Action) As String()
         Dim items As String() = Nothing
         WhileOpen(form.BookmarksToolStripMenuItem, Sub()
-                                                       items = Forms.book.ListBox1.Items.Cast(Of String).Select(Function(item) item.Trim()).ToArray()
+                                                       items = Forms.book.ListBox1.Items.Cast(Of String).ToArray()
                                                        change?.Invoke()
                                                        Forms.book.Button4.PerformClick()
                                                    End Sub)
