@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports Melnolix
 
 ' The tests share one thread, since a window answers only on the thread that made it.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
