@@ -1,6 +1,8 @@
 Public Class StartTests
     <Fact>
     Public Sub StartWritesFoldersAndErrorPageAndShowsItOffline()
+        ' With no start page saved, the fixed homepage is the start page.
+        If GetAllSettings("Melnolix", "options") IsNot Nothing Then DeleteSetting("Melnolix", "options")
         Dim form As Form1 = Started()
         Assert.True(Directory.Exists("C:\MelnoLix\cache"))
         Assert.True(Directory.Exists("C:\MelnoLix\bookmarks"))
