@@ -115,7 +115,10 @@ Public Class Engine
         loads += 1
         Dim number As Integer = loads
         Dim url As String = address
+        ' The file to read, kept as given: Mono's Uri turns backslashes in a file name into slashes.
+        Dim local As String = Nothing
         If File.Exists(address) Then
+            local = address
             url = New Uri(Path.GetFullPath(address)).AbsoluteUri
         ElseIf Not address.Contains("://") Then
             url = "http://" & address
@@ -123,6 +126,7 @@ Public Class Engine
         Dim location As Uri = Nothing
         If Not Uri.TryCreate(url, UriKind.Absolute, location) Then location = New Uri("about:blank")
         url = location.AbsoluteUri
+        If local Is Nothing AndAlso location.IsFile Then local = location.LocalPath
         pending = url
         RaiseEvent LoadStarted(Me, New LoadStartedEventArgs(url, ""))
         RaiseEvent ProgressChanged(Me, New ProgressChangedEventArgs(0, 100))
@@ -131,10 +135,8 @@ Public Class Engine
             Sub()
                 Dim html As String
                 Try
-                    If File.Exists(address) Then
-                        html = File.ReadAllText(address)
-                    ElseIf location.IsFile Then
-                        html = File.ReadAllText(location.LocalPath)
+                    If local IsNot Nothing Then
+                        html = File.ReadAllText(local)
                     Else
                         Using client As New WebClient With {.Encoding = Text.Encoding.UTF8}
                             html = client.DownloadString(location)
