@@ -102,7 +102,7 @@ Public Class Form1
         times.Text = TimeOfDay
         ' Open Link is enabled only while the focused element is an anchor. Tag names compare in
         ' upper case.
-        If browser.Document.ActiveElement.TagName = "A" Then
+        If browser.Document IsNot Nothing AndAlso browser.Document.ActiveElement.TagName = "A" Then
             ToolStripMenuItem1.Enabled = True
         Else
             ToolStripMenuItem1.Enabled = False
@@ -208,7 +208,9 @@ Public Class Form1
     End Sub
 
     Private Sub GoToTopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoToTopToolStripMenuItem.Click
-        browser.Document.Window.ScrollTo(0, 0)
+        If browser.Document IsNot Nothing Then
+            browser.Document.Window.ScrollTo(0, 0)
+        End If
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
@@ -231,9 +233,10 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' End stops the program at once, so FormClosed does not run.
+    ''' End stops the program at once, so FormClosed does not run and the tray icon is hidden here.
     ''' </summary>
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        NotifyIcon1.Visible = False
         End
     End Sub
 

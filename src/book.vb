@@ -2,7 +2,9 @@ Public Class book
     Const savp As String = "C:\MelnoLix\bookmarks"
     Const desct As String = "C:\MelnoLix\cache"
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Form1.browser.Navigate(ListBox1.SelectedItem)
+        If ListBox1.SelectedItem IsNot Nothing Then
+            Form1.browser.Navigate(ListBox1.SelectedItem)
+        End If
     End Sub
     Private Sub book_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The list stays hidden while it is refilled.
@@ -92,7 +94,7 @@ Public Class book
     End Sub
 
     Private Sub ListBox1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDoubleClick
-        If e.Button = Windows.Forms.MouseButtons.Left Then
+        If e.Button = Windows.Forms.MouseButtons.Left AndAlso ListBox1.SelectedItem IsNot Nothing Then
 
             Form1.browser.Navigate(ListBox1.SelectedItem)
 
@@ -108,12 +110,14 @@ Public Class book
     End Sub
 
     Private Sub GoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoToolStripMenuItem.Click
-        Form1.browser.Navigate(ListBox1.SelectedItem)
+        If ListBox1.SelectedItem IsNot Nothing Then
+            Form1.browser.Navigate(ListBox1.SelectedItem)
+        End If
     End Sub
 
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim mb As String = MsgBox("Do you want to clear your bookmarks. ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm")
+        Dim mb As String = MsgBox("Do you want to clear your bookmarks. ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm")
         ' 7 is the No answer; any other answer clears the list.
         If mb = 7 Then
             Exit Sub

@@ -57,6 +57,8 @@ Public Class DialogTests
         form.ToolStripButton8.PerformClick()
         Dim b As String = New Uri(Open(form, "Page B")).AbsoluteUri
         form.ToolStripButton8.PerformClick()
+        ' Saved on close, both come back as they were.
+        Assert.Equal({a, b}, Listed(form, Nothing))
         Assert.Equal({a, b}, Listed(form, Sub()
                                               Forms.book.ListBox1.SelectedIndex = 0
                                               Forms.book.Button3.PerformClick()
@@ -64,6 +66,10 @@ Public Class DialogTests
         Assert.Equal({b}, Listed(form, Sub() Answer(MsgBoxResult.No, AddressOf Forms.book.Button5.PerformClick)))
         Assert.Equal({b}, Listed(form, Sub() Answer(MsgBoxResult.Yes, AddressOf Forms.book.Button5.PerformClick)))
         Assert.Empty(Listed(form, Nothing))
+        ' Go Selected with nothing selected stays on the page.
+        Forms.book.Show()
+        Forms.book.Button2.PerformClick()
+        Forms.book.Close()
         Assert.Equal("0", File.ReadAllText("C:\MelnoLix\bookmarks\bookmarkscount.db").Trim())
     End Sub
 

@@ -14,6 +14,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub StartPageNoneLeavesOpenLinkOffAndGoToTopHarmless()
+        SaveSetting("Melnolix", "options", "settings_r1", False)
+        SaveSetting("Melnolix", "options", "settings_r2", True)
+        Try
+            Forms.Form1 = Nothing
+            Dim form As Form1 = Forms.Form1
+            form.Show()
+            WaitFor(Function() Not form.ToolStripMenuItem1.Enabled)
+            form.GoToTopToolStripMenuItem.PerformClick()
+            Assert.Equal("MelnoLix Browser", form.Text)
+        Finally
+            DeleteSetting("Melnolix", "options")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ResizeAndMainMenu()
         Dim form As Form1 = Started()
         form.Width = 1000
