@@ -66,7 +66,7 @@ Public Class DialogTests
         Assert.Equal({b}, Listed(form, Sub() Answer(MsgBoxResult.No, AddressOf Forms.book.Button5.PerformClick)))
         Assert.Equal({b}, Listed(form, Sub() Answer(MsgBoxResult.Yes, AddressOf Forms.book.Button5.PerformClick)))
         Assert.Empty(Listed(form, Nothing))
-        ' Go Selected with nothing selected stays on the page.
+        ' Go Selected with nothing selected is no error.
         Forms.book.Show()
         Forms.book.Button2.PerformClick()
         Forms.book.Close()
