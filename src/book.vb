@@ -16,15 +16,15 @@ Public Class book
         ListBox1.Items.Clear()
         nofb.LoadFile("C:\MelnoLix\bookmarks\bookmarkscount.db", RichTextBoxStreamType.PlainText)
         bookt.LoadFile("C:\MelnoLix\bookmarks\bookmarksdb.db", RichTextBoxStreamType.PlainText)
-        Dim bcount2 As Integer
-        Dim waf() As String = Split(bookt.Text, "|")
-        bcount2 = 0
+        Dim bcount As Integer
+        Dim entries() As String = Split(bookt.Text, "|")
+        bcount = 0
 
         ' The count file decides how many entries are listed, and entries beyond that count are
         ' ignored. A count that is not a number reads as 0. Trim drops the line break before each entry.
-        While bcount2 <> Val(nofb.Text)
-            ListBox1.Items.Add(waf(bcount2).Trim())
-            bcount2 += 1
+        While bcount <> Val(nofb.Text)
+            ListBox1.Items.Add(entries(bcount).Trim())
+            bcount += 1
         End While
 
         ' The folder is created here so that saving on close has a place to write.
