@@ -117,9 +117,8 @@ Public Class book
 
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim mb As String = MsgBox("Do you want to clear your bookmarks. ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm")
-        ' 7 is the No answer; any other answer clears the list.
-        If mb = 7 Then
+        ' Any answer but No clears the list.
+        If MsgBox("Do you want to clear your bookmarks. ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm") = MsgBoxResult.No Then
             Exit Sub
         Else
             ListBox1.Items.Clear()
