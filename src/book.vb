@@ -61,7 +61,7 @@ Public Class book
         ' Each entry is read by moving the selection from index 0 upward, so entries are saved in
         ' list order. With an empty list, setting the index fails, the error is skipped and the
         ' loop does not run.
-        While bcount <> Val(ListBox1.Items.Count)
+        While bcount <> ListBox1.Items.Count
             savet.Text = (savet.Text & ListBox1.SelectedItem & "|") & vbCrLf
             ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
             bcount += 1
@@ -69,7 +69,7 @@ Public Class book
 
         ' Each entry was followed by "|" and a two-character line break; this drops only the last
         ' character. For "a" and "b": 10 characters become 9.
-        savet.Text = Microsoft.VisualBasic.Mid(savet.Text, 1, Len(savet.Text) - 1)
+        savet.Text = Mid(savet.Text, 1, Len(savet.Text) - 1)
         savet.SaveFile("C:\MelnoLix\bookmarks\bookmarksdb.db", RichTextBoxStreamType.PlainText)
         nofb.Text = ListBox1.Items.Count
         nofb.SaveFile("C:\MelnoLix\bookmarks\bookmarkscount.db", RichTextBoxStreamType.PlainText)
