@@ -7,7 +7,7 @@ Imports System.Drawing
 ''' </summary>
 Public Class Form1
     Const bname As String = "MelnoLix Browser"
-    Const splash As String = "C:\MelnoLix\screens"
+    Const screensPath As String = "C:\MelnoLix\screens"
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Hiding the icon removes it from the tray as soon as the window closes.
@@ -23,8 +23,8 @@ Public Class Form1
         If Dir("C:\MelnoLix", FileAttribute.Directory) = "" Then 'creates the system folders
             MkDir("C:\MelnoLix")
         End If
-        If Dir(splash, FileAttribute.Directory) = "" Then
-            MkDir(splash)
+        If Dir(screensPath, FileAttribute.Directory) = "" Then
+            MkDir(screensPath)
         End If
         If Dir("C:\MelnoLix\cache", FileAttribute.Directory) = "" Then
             MkDir("C:\MelnoLix\cache")

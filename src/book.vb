@@ -1,6 +1,6 @@
 Public Class book
     Const savp As String = "C:\MelnoLix\bookmarks"
-    Const desct As String = "C:\MelnoLix\cache"
+    Const cachePath As String = "C:\MelnoLix\cache"
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ListBox1.SelectedItem IsNot Nothing Then
             Form1.browser.Navigate(ListBox1.SelectedItem)
